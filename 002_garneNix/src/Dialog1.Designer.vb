@@ -82,7 +82,7 @@ Partial Class Dialog1
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(143, 20)
         Me.TextBox2.TabIndex = 2
-        Me.TextBox2.Text = "NOT COMPLTABLE"
+        Me.TextBox2.Text = "NOT COMPATIBLE"
         '
         'Label1
         '

@@ -32,6 +32,7 @@ Public Class FormsTests
     <Fact>
     Public Sub Dialog1HandsBackTheButtonPressed()
         Using dialog As New Dialog1()
+            Assert.Equal("NOT COMPATIBLE", dialog.Controls("TextBox2").Text)
             Dim result As DialogResult
             Drive(Sub() result = dialog.ShowDialog(), accept:=True)
             Assert.Equal(DialogResult.OK, result)
