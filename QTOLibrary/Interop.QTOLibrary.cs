@@ -241,11 +241,10 @@ namespace QTOLibrary
 namespace QTOLibrary
 {
     /// <summary>
-    /// TypeLibType 2 is FCanCreate and ClassInterface 0 is None. The extern InternalCall methods
-    /// have no managed body: the runtime forwards each call to the COM object. Their DispIds must
-    /// match those declared on ICFObject.
+    /// The extern InternalCall methods have no managed body: the runtime forwards each call to the
+    /// COM object. Their DispIds must match those declared on ICFObject.
     /// </summary>
-    [System.Runtime.InteropServices.Guid("60EB3672-E108-48E5-8F14-9E3DC7D618E0"), System.Runtime.InteropServices.TypeLibType((short)2), System.Reflection.DefaultMember("Value"), System.Runtime.InteropServices.ClassInterface((short)0)]
+    [System.Runtime.InteropServices.Guid("60EB3672-E108-48E5-8F14-9E3DC7D618E0"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate), System.Reflection.DefaultMember("Value"), System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None)]
     [System.Runtime.InteropServices.ComImport]
     public class CFObjectClass : ICFObject, CFObject
     {
@@ -280,7 +279,7 @@ namespace QTOLibrary
     /// The DispId on get_ItemByKey must match the one on ICFObjects. The item comes back as a
     /// CFObject interface pointer.
     /// </summary>
-    [System.Runtime.InteropServices.Guid("14E8B49D-DB67-4B32-9CCB-0F3416866ADC"), System.Runtime.InteropServices.ClassInterface((short)0)]
+    [System.Runtime.InteropServices.Guid("14E8B49D-DB67-4B32-9CCB-0F3416866ADC"), System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None)]
     [System.Runtime.InteropServices.ComImport]
     public class CFObjectsClass : ICFObjects, CFObjects
     {
@@ -294,27 +293,26 @@ namespace QTOLibrary
     /// <summary>
     /// The members forward to the COM object and share their DispIds with IQTError.
     /// </summary>
-    [System.Runtime.InteropServices.Guid("BF72FADC-9E2E-47C3-82FE-DE38FE50168C"), System.Runtime.InteropServices.TypeLibType((short)2), System.Runtime.InteropServices.ClassInterface((short)0)]
+    [System.Runtime.InteropServices.Guid("BF72FADC-9E2E-47C3-82FE-DE38FE50168C"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate), System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None)]
     [System.Runtime.InteropServices.ComImport]
     public class ErrorClass : IQTError, Error
     {
         [System.Runtime.InteropServices.DispId(786441), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern void Clear();
         /// <summary>
-        /// TypeLibFunc 64 is FHidden, so this member is kept out of browsers while remaining
-        /// callable.
+        /// FHidden keeps this member out of browsers while it remains callable.
         /// </summary>
-        [System.Runtime.InteropServices.DispId(786433), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.TypeLibFunc((short)64)]
+        [System.Runtime.InteropServices.DispId(786433), System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall), System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FHidden)]
         public virtual extern void _SetErrorInfo(int ErrorCode, int SourceClass, int SourceReferenceType, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] string SourceReference);
     }
 }
 namespace QTOLibrary
 {
     /// <summary>
-    /// TypeLibType 4160 is FDual (64) plus FDispatchable (4096). Calls can therefore go through the
-    /// vtable or through IDispatch, and the DispIds must keep matching the type library.
+    /// FDual and FDispatchable let calls go through the vtable or through IDispatch, so the DispIds
+    /// must keep matching the type library.
     /// </summary>
-    [System.Runtime.InteropServices.Guid("47ECAC10-2F4B-4F79-8702-ECE38A887E8A"), System.Runtime.InteropServices.TypeLibType((short)4160), System.Reflection.DefaultMember("Value")]
+    [System.Runtime.InteropServices.Guid("47ECAC10-2F4B-4F79-8702-ECE38A887E8A"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable), System.Reflection.DefaultMember("Value")]
     [System.Runtime.InteropServices.ComImport]
     public interface ICFObject
     {
@@ -328,7 +326,7 @@ namespace QTOLibrary
 }
 namespace QTOLibrary
 {
-    [System.Runtime.InteropServices.Guid("A3732EA4-F490-4F30-8C7B-37750215D11F"), System.Runtime.InteropServices.TypeLibType((short)4160), System.Runtime.InteropServices.ComImport]
+    [System.Runtime.InteropServices.Guid("A3732EA4-F490-4F30-8C7B-37750215D11F"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable), System.Runtime.InteropServices.ComImport]
     public interface ICFObjects
     {
         /// <summary>
@@ -342,7 +340,7 @@ namespace QTOLibrary
 }
 namespace QTOLibrary
 {
-    [System.Runtime.InteropServices.Guid("2A7BCC60-AE86-4707-81A9-CD2227BBD97A"), System.Runtime.InteropServices.TypeLibType((short)4160)]
+    [System.Runtime.InteropServices.Guid("2A7BCC60-AE86-4707-81A9-CD2227BBD97A"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.ComImport]
     public interface IQTChapter : IQTObject
     {
@@ -363,7 +361,7 @@ namespace QTOLibrary
 }
 namespace QTOLibrary
 {
-    [System.Runtime.InteropServices.Guid("F0B2D3E8-7B9C-407A-9F82-C56E3F9533D0"), System.Runtime.InteropServices.TypeLibType((short)4160)]
+    [System.Runtime.InteropServices.Guid("F0B2D3E8-7B9C-407A-9F82-C56E3F9533D0"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.ComImport]
     public interface IQTChapters : System.Collections.IEnumerable
     {
@@ -378,19 +376,19 @@ namespace QTOLibrary
 }
 namespace QTOLibrary
 {
-    [System.Runtime.InteropServices.Guid("70E6D439-F975-4969-83C5-855534600B3A"), System.Runtime.InteropServices.TypeLibType((short)4160)]
+    [System.Runtime.InteropServices.Guid("70E6D439-F975-4969-83C5-855534600B3A"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.ComImport]
     public interface IQTError
     {
         [System.Runtime.InteropServices.DispId(786441)]
         void Clear();
-        [System.Runtime.InteropServices.DispId(786433), System.Runtime.InteropServices.TypeLibFunc((short)64)]
+        [System.Runtime.InteropServices.DispId(786433), System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FHidden)]
         void _SetErrorInfo(int ErrorCode, int SourceClass, int SourceReferenceType, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] string SourceReference);
     }
 }
 namespace QTOLibrary
 {
-    [System.Runtime.InteropServices.Guid("D464A8C3-5BC8-48FB-B1F6-7EA0A32E9BB8"), System.Runtime.InteropServices.TypeLibType((short)4160)]
+    [System.Runtime.InteropServices.Guid("D464A8C3-5BC8-48FB-B1F6-7EA0A32E9BB8"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.ComImport]
     public interface IQTEventListeners
     {
@@ -408,7 +406,7 @@ namespace QTOLibrary
 }
 namespace QTOLibrary
 {
-    [System.Runtime.InteropServices.Guid("F10FB760-2AFB-48B4-AD2E-800865A23232"), System.Runtime.InteropServices.TypeLibType((short)4160)]
+    [System.Runtime.InteropServices.Guid("F10FB760-2AFB-48B4-AD2E-800865A23232"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.ComImport]
     public interface IQTEventObject
     {
@@ -426,7 +424,7 @@ namespace QTOLibrary
 }
 namespace QTOLibrary
 {
-    [System.Runtime.InteropServices.Guid("0CCD18D4-4DE3-4CB6-9DB7-4232A8A066D3"), System.Runtime.InteropServices.TypeLibType((short)4160)]
+    [System.Runtime.InteropServices.Guid("0CCD18D4-4DE3-4CB6-9DB7-4232A8A066D3"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.ComImport]
     public interface IQTExporter : IQTObject
     {
@@ -452,7 +450,7 @@ namespace QTOLibrary
 }
 namespace QTOLibrary
 {
-    [System.Runtime.InteropServices.Guid("88B370F8-683E-4403-855E-0783E2A7CE34"), System.Runtime.InteropServices.TypeLibType((short)4160)]
+    [System.Runtime.InteropServices.Guid("88B370F8-683E-4403-855E-0783E2A7CE34"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.ComImport]
     public interface IQTExporters : System.Collections.IEnumerable
     {
@@ -469,7 +467,7 @@ namespace QTOLibrary
 }
 namespace QTOLibrary
 {
-    [System.Runtime.InteropServices.Guid("7F9B97B0-D0D0-4036-815B-4E2A874CCD4B"), System.Runtime.InteropServices.TypeLibType((short)4160)]
+    [System.Runtime.InteropServices.Guid("7F9B97B0-D0D0-4036-815B-4E2A874CCD4B"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.ComImport]
     public interface IQTHotspot : IQTObject
     {
@@ -485,7 +483,7 @@ namespace QTOLibrary
 }
 namespace QTOLibrary
 {
-    [System.Runtime.InteropServices.Guid("C210E589-6B11-41F3-BFD6-79FDF3A206D6"), System.Runtime.InteropServices.TypeLibType((short)4160)]
+    [System.Runtime.InteropServices.Guid("C210E589-6B11-41F3-BFD6-79FDF3A206D6"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.ComImport]
     public interface IQTHotspots : System.Collections.IEnumerable
     {
@@ -495,7 +493,7 @@ namespace QTOLibrary
 }
 namespace QTOLibrary
 {
-    [System.Runtime.InteropServices.Guid("516DB716-A2D9-4E0C-B724-3B70A2724DE9"), System.Runtime.InteropServices.TypeLibType((short)4160)]
+    [System.Runtime.InteropServices.Guid("516DB716-A2D9-4E0C-B724-3B70A2724DE9"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.ComImport]
     public interface IQTMatrix
     {

@@ -12,7 +12,7 @@ namespace QTOLibrary
     /// Created through COM by this GUID. Each extern member has no managed body, and the runtime
     /// forwards the call to the COM object.
     /// </summary>
-    [TypeLibType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     [Guid("C69EBBD4-3B66-4BF6-BE1B-E2B44C5154B2")]
     [ClassInterface(ClassInterfaceType.None)]
     [ComImport()]
@@ -90,7 +90,7 @@ namespace QTOLibrary
     /// This is a dispatch-only event interface. Events arrive by DispId, so 1 and 2 must stay
     /// paired with QTEvent and Error.
     /// </summary>
-    [TypeLibType(((short)4096))]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [Guid("706BC692-B613-4B6E-97E7-2C2104C1D06E")]
     [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     [ComImport()]

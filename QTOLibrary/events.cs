@@ -6,7 +6,7 @@ namespace QTOLibrary
 	/// The managed events of _IQTObjectEvents. ComEventInterface hands a subscription made on a
 	/// QuickTime object to _IQTObjectEvents_EventProvider, which joins the object's connection point.
 	/// </summary>
-	[ComEventInterface(typeof(_IQTObjectEvents), typeof(_IQTObjectEvents_EventProvider)), ComVisible(false), TypeLibType(16)]
+	[ComEventInterface(typeof(_IQTObjectEvents), typeof(_IQTObjectEvents_EventProvider)), ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
 	public interface _IQTObjectEvents_Event
 	{
 		event _IQTObjectEvents_QTEventEventHandler QTEvent;

@@ -6,10 +6,10 @@ using System.Runtime.InteropServices;
 namespace QTOLibrary
 {
 	/// <summary>
-	/// TypeLibType(4160) marks a dual, dispatchable interface. In a ComImport interface the member
-	/// order sets the vtable slots, so members must not be reordered, inserted or removed.
+	/// In a ComImport interface the member order sets the vtable slots, so members must not be
+	/// reordered, inserted or removed.
 	/// </summary>
-	[ComImport, Guid("7B63E33C-76F2-4891-A920-FBF4D91EE33F"), TypeLibType(4160)]
+	[ComImport, Guid("7B63E33C-76F2-4891-A920-FBF4D91EE33F"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	public interface IQTTrack : IQTObject
 	{
 		/// <summary>
@@ -45,7 +45,7 @@ namespace QTOLibrary
 	/// <summary>
 	/// Enumeration goes through the standard COM new-enum member, DispId -4.
 	/// </summary>
-	[ComImport, Guid("0C1EACCD-B10C-4930-83EB-F147E69F5572"), TypeLibType(4160)]
+	[ComImport, Guid("0C1EACCD-B10C-4930-83EB-F147E69F5572"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	public interface IQTTracks : IEnumerable
 	{
 		/// <summary>
@@ -61,7 +61,7 @@ namespace QTOLibrary
 		[MethodImpl(MethodImplOptions.InternalCall), DispId(659458)]
 		void Remove([In, MarshalAs(UnmanagedType.Struct)] object Item);
 	}
-	[ComImport, Guid("3CEAE58F-44BD-4905-96DC-971D72780878"), TypeLibType(4160)]
+	[ComImport, Guid("3CEAE58F-44BD-4905-96DC-971D72780878"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	public interface IQTUtils
 	{
 		/// <summary>
@@ -78,7 +78,7 @@ namespace QTOLibrary
 		[MethodImpl(MethodImplOptions.InternalCall), DispId(659459)]
 		int QTErrorFromErrorCode([In] int ErrorCode);
 	}
-	[ComImport, TypeLibType(4160), Guid("B12C3545-BBDE-4664-A4C4-806FE12F15C3")]
+	[ComImport, TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable), Guid("B12C3545-BBDE-4664-A4C4-806FE12F15C3")]
 	public interface IQTVRNode : IQTObject
 	{
 		[MethodImpl(MethodImplOptions.InternalCall), DispId(659737)]
@@ -86,7 +86,7 @@ namespace QTOLibrary
 		[MethodImpl(MethodImplOptions.InternalCall), DispId(659738)]
 		void _SetObjectProperty([In] int propertyClass, [In] int propertyID, [In] int valueFormat, [In] ref int valueBuffer, [In] int valueBufferSize, [In] int valueFlags, [In] ref int paramArray, [In] int paramArrayCount);
 	}
-	[ComImport, Guid("5F3B7CC7-CA8A-4F35-AC3C-D9DD0CC7D729"), TypeLibType(4160)]
+	[ComImport, Guid("5F3B7CC7-CA8A-4F35-AC3C-D9DD0CC7D729"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	public interface IQTVRNodes : IEnumerable
 	{
 		[MethodImpl(MethodImplOptions.InternalCall), DispId(-4)][return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
@@ -331,10 +331,7 @@ namespace QTOLibrary
 		[DispId(-4), MethodImpl(MethodImplOptions.InternalCall)][return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
 		public virtual extern IEnumerator GetEnumerator();
 	}
-	/// <summary>
-	/// TypeLibType(2) marks the coclass as creatable.
-	/// </summary>
-	[ClassInterface(ClassInterfaceType.None), ComImport, Guid("A882BDEE-BD01-4B16-9EAF-04B74A43DF7C"), TypeLibType(2)]
+	[ClassInterface(ClassInterfaceType.None), ComImport, Guid("A882BDEE-BD01-4B16-9EAF-04B74A43DF7C"), TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	public class QTMatrixClass : IQTMatrix, QTMatrix
 	{
 		[MethodImpl(MethodImplOptions.InternalCall), DispId(659457)]

@@ -5,10 +5,10 @@ namespace QTOLibrary
 	using System.Runtime.CompilerServices;
 	
 	/// <summary>
-	/// 4160 sets the Dual and Dispatchable flags, so the interface can be called through its vtable
-	/// or through IDispatch by DispId.
+	/// The Dual and Dispatchable flags let the interface be called through its vtable or through
+	/// IDispatch by DispId.
 	/// </summary>
-	[TypeLibType(((System.Int16)(4160)))]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("508F76F6-A356-4779-A592-89AA398670BA")]
 	[ComImport()]
 	public interface IQTObject
@@ -26,7 +26,7 @@ namespace QTOLibrary
 		void _SetObjectProperty([In()] int propertyClass, [In()] int propertyID, [In()] int valueFormat, [In()] ref int valueBuffer, [In()] int valueBufferSize, [In()] int valueFlags, [In()] ref int paramArray, [In()] int paramArrayCount);
 	}
 	
-	[TypeLibType(((System.Int16)(4160)))]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("6D307784-BE9F-46D9-A8DA-21EFD156F3CA")]
 	[ComImport()]
 	public interface IQTQuickTime : IQTObject
@@ -49,7 +49,7 @@ namespace QTOLibrary
 		int get_ComponentVersion([In()] int Type, [In()] int SubType, [In()] int Manufacturer);
 	}
 	
-	[TypeLibType(((System.Int16)(4160)))]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("7C1139DF-A316-4C15-AD77-E32381887D08")]
 	[ComImport()]
 	public interface IQTSettings : IQTObject
@@ -86,7 +86,7 @@ namespace QTOLibrary
 		void EmptyDownloadCache([In()] [Optional()] [MarshalAs(UnmanagedType.Struct)] object inFlags);
 	}
 	
-	[TypeLibType(((System.Int16)(4160)))]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("BEE6A65B-92EB-4F66-8793-749905A024F4")]
 	[ComImport()]
 	public interface IQTStream : IQTObject
@@ -100,7 +100,7 @@ namespace QTOLibrary
 		new void _SetObjectProperty([In()] int propertyClass, [In()] int propertyID, [In()] int valueFormat, [In()] ref int valueBuffer, [In()] int valueBufferSize, [In()] int valueFlags, [In()] ref int paramArray, [In()] int paramArrayCount);
 	}
 	
-	[TypeLibType(((System.Int16)(4160)))]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("D75A4EFE-6E14-4338-8800-2E7A91C07BE4")]
 	[ComImport()]
 	public interface IQTStreams : System.Collections.IEnumerable
