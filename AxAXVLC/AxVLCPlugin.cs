@@ -369,8 +369,7 @@ namespace AxAXVLC
             {
                 throw new AxHost.InvalidActiveXStateException("getVariable", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            object obj2 = this.ocx.getVariable(name);
-            return obj2;
+            return this.ocx.getVariable(name);
         }
 
         /// <summary>
@@ -510,20 +509,17 @@ namespace AxAXVLC
         /// </summary>
         public virtual void play()
         {
-            EventArgs e = new EventArgs();
-            this.parent.RaiseOnplayEvent(this.parent, e);
+            this.parent.RaiseOnplayEvent(this.parent, new EventArgs());
         }
 
         public virtual void pause()
         {
-            EventArgs e = new EventArgs();
-            this.parent.RaiseOnpauseEvent(this.parent, e);
+            this.parent.RaiseOnpauseEvent(this.parent, new EventArgs());
         }
 
         public virtual void stop()
         {
-            EventArgs e = new EventArgs();
-            this.parent.RaiseOnstopEvent(this.parent, e);
+            this.parent.RaiseOnstopEvent(this.parent, new EventArgs());
         }
     }
 }

@@ -61,30 +61,10 @@ namespace QTOLibrary
         private System.Runtime.InteropServices.ComTypes.IConnectionPoint m_ConnectionPoint;
         private void Init()
         {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
-            System.Guid connectionPointGuid = new System.Guid(new byte[]
-			{
-				146, 
-				198, 
-				107, 
-				112, 
-				19, 
-				182, 
-				110, 
-				75, 
-				151, 
-				231, 
-				44, 
-				33, 
-				4, 
-				193, 
-				208, 
-				110
-			});
-            // FindConnectionPoint looks up the outgoing interface by this identifier. The bytes
-            // must stay exactly as they are, or no connection point is found.
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref connectionPointGuid, out connectionPoint);
-            this.m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)connectionPoint;
+            System.Guid connectionPointGuid = typeof(_IQTObjectEvents).GUID;
+            // FindConnectionPoint looks up the outgoing interface by this identifier, the IID of
+            // _IQTObjectEvents.
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref connectionPointGuid, out this.m_ConnectionPoint);
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
