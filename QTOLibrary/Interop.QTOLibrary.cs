@@ -84,15 +84,15 @@ namespace QTOLibrary
                 // Each add makes its own helper and its own COM subscription. One component
                 // notification therefore reaches every helper, and each helper forwards only the
                 // kind it holds a delegate for.
-                _IQTObjectEvents_SinkHelper iQTObjectEvents_SinkHelper = new _IQTObjectEvents_SinkHelper();
+                _IQTObjectEvents_SinkHelper sinkHelper = new _IQTObjectEvents_SinkHelper();
                 int dwCookie;
                 // Advise happens before the delegate is set. A notification arriving in between
                 // reaches a helper whose delegate is still null and is dropped. The cookie is kept
                 // because Unadvise needs it to end this one subscription.
-                this.m_ConnectionPoint.Advise(iQTObjectEvents_SinkHelper, out dwCookie);
-                iQTObjectEvents_SinkHelper.m_dwCookie = dwCookie;
-                iQTObjectEvents_SinkHelper.m_QTEventDelegate = handler;
-                this.m_aEventSinkHelpers.Add(iQTObjectEvents_SinkHelper);
+                this.m_ConnectionPoint.Advise(sinkHelper, out dwCookie);
+                sinkHelper.m_dwCookie = dwCookie;
+                sinkHelper.m_QTEventDelegate = handler;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
@@ -115,11 +115,11 @@ namespace QTOLibrary
                     // are skipped by the null test.
                     for (int i = 0; i < count; i++)
                     {
-                        _IQTObjectEvents_SinkHelper iQTObjectEvents_SinkHelper = (_IQTObjectEvents_SinkHelper)this.m_aEventSinkHelpers[i];
-                        if (iQTObjectEvents_SinkHelper.m_QTEventDelegate != null && iQTObjectEvents_SinkHelper.m_QTEventDelegate.Equals(handler))
+                        _IQTObjectEvents_SinkHelper sinkHelper = (_IQTObjectEvents_SinkHelper)this.m_aEventSinkHelpers[i];
+                        if (sinkHelper.m_QTEventDelegate != null && sinkHelper.m_QTEventDelegate.Equals(handler))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
-                            this.m_ConnectionPoint.Unadvise(iQTObjectEvents_SinkHelper.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
                             // count was read before RemoveAt, so count <= 1 means the helper just
                             // removed was the last one. The connection point is then released and
                             // both fields are cleared, so the next add runs Init and builds a
@@ -153,12 +153,12 @@ namespace QTOLibrary
                 {
                     this.Init();
                 }
-                _IQTObjectEvents_SinkHelper iQTObjectEvents_SinkHelper = new _IQTObjectEvents_SinkHelper();
+                _IQTObjectEvents_SinkHelper sinkHelper = new _IQTObjectEvents_SinkHelper();
                 int dwCookie;
-                this.m_ConnectionPoint.Advise(iQTObjectEvents_SinkHelper, out dwCookie);
-                iQTObjectEvents_SinkHelper.m_dwCookie = dwCookie;
-                iQTObjectEvents_SinkHelper.m_ErrorDelegate = handler;
-                this.m_aEventSinkHelpers.Add(iQTObjectEvents_SinkHelper);
+                this.m_ConnectionPoint.Advise(sinkHelper, out dwCookie);
+                sinkHelper.m_dwCookie = dwCookie;
+                sinkHelper.m_ErrorDelegate = handler;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
@@ -180,11 +180,11 @@ namespace QTOLibrary
                     int count = this.m_aEventSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
-                        _IQTObjectEvents_SinkHelper iQTObjectEvents_SinkHelper = (_IQTObjectEvents_SinkHelper)this.m_aEventSinkHelpers[i];
-                        if (iQTObjectEvents_SinkHelper.m_ErrorDelegate != null && iQTObjectEvents_SinkHelper.m_ErrorDelegate.Equals(handler))
+                        _IQTObjectEvents_SinkHelper sinkHelper = (_IQTObjectEvents_SinkHelper)this.m_aEventSinkHelpers[i];
+                        if (sinkHelper.m_ErrorDelegate != null && sinkHelper.m_ErrorDelegate.Equals(handler))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
-                            this.m_ConnectionPoint.Unadvise(iQTObjectEvents_SinkHelper.m_dwCookie);
+                            this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
                             if (count <= 1)
                             {
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);

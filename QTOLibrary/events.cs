@@ -51,9 +51,9 @@ namespace QTOLibrary
 			{
 				if (this.m_ConnectionPoint != null)
 				{
-					foreach (_IQTObjectEvents_SinkHelper iQTObjectEvents_SinkHelper in this.m_aEventSinkHelpers)
+					foreach (_IQTObjectEvents_SinkHelper sinkHelper in this.m_aEventSinkHelpers)
 					{
-						this.m_ConnectionPoint.Unadvise(iQTObjectEvents_SinkHelper.m_dwCookie);
+						this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 					}
 					Marshal.ReleaseComObject(this.m_ConnectionPoint);
 				}
